@@ -6,7 +6,7 @@ Imports System.Windows.Forms
 ''' Routes mouse events from up to three hosted controls to colour changes. MyButton and MyButton2
 ''' recolour their Parent, so they need a parent before events fire. MyButton3 recolours itself.
 ''' </summary>
-Public Class ButtonHoverHandler
+Public Class btnClickLogic
     Private ReadOnly HoverColor As Color = Color.MidnightBlue
     Private ReadOnly NormalColor As Color = Color.FromArgb(30, 30, 30)
 

@@ -237,7 +237,7 @@ Module MyRegistry
     Public Property FirstRun As Boolean
         Get
             Try
-                Dim tmpRegistry As RegistryKey = Registry.CurrentUser.CreateSubKey("Software\VelleNix")
+                Dim tmpRegistry As RegistryKey = Registry.CurrentUser.CreateSubKey("Software\VelleNix\")
                 ' A missing or unparsable value counts as a first run.
                 Dim tmpRegData As Boolean = Boolean.Parse(tmpRegistry.GetValue("FirstRun"))
                 Return tmpRegData
@@ -252,7 +252,7 @@ Module MyRegistry
     End Property
 
     Public Sub writeFirstRunRegSettings()
-        Dim key As RegistryKey = Registry.CurrentUser.CreateSubKey("Software\VelleNix")
+        Dim key As RegistryKey = Registry.CurrentUser.CreateSubKey("Software\VelleNix\")
         key.SetValue("FileHandler", "")
         ' The Double is stored as its string form, so 2.0 is saved as "2". The Integer values
         ' below are stored as DWORDs.

@@ -1,0 +1,48 @@
+' Stand-in for the Windows Script Host shell (COM ProgId "WScript.Shell"), which Mono cannot
+' create. CreateObject("WScript.Shell") finds this class by its ProgId. It holds only the two
+' members MyRegistry.RegisterTrust calls, both working on the real registry, for
+' HKEY_CURRENT_USER names only.
+Imports Microsoft.Win32
+
+<System.Runtime.InteropServices.ProgId("WScript.Shell")>
+Public Class WScriptShell
+    Private Const HKCU As String = "HKEY_CURRENT_USER\"
+
+    ''' <summary>
+    ''' A name ending in "\" reads that key's default value, any other the named value. A missing
+    ''' key or value throws.
+    ''' </summary>
+    Public Function RegRead(ByVal name As String) As Object
+        Dim value As Object = Nothing
+        Dim key As RegistryKey = Registry.CurrentUser.OpenSubKey(KeyPath(name))
+        If key IsNot Nothing Then value = key.GetValue(ValueName(name))
+        If value Is Nothing Then Throw New ArgumentException("Unable to open registry key """ & name & """ for reading.")
+        Return value
+    End Function
+
+    ''' <summary>
+    ''' Writes the named value, creating its key. type is "REG_SZ" or "REG_DWORD".
+    ''' </summary>
+    Public Sub RegWrite(ByVal name As String, ByVal value As Object, ByVal type As String)
+        Dim key As RegistryKey = Registry.CurrentUser.CreateSubKey(KeyPath(name))
+        Select Case type
+            Case "REG_SZ"
+                key.SetValue(ValueName(name), CStr(value), RegistryValueKind.String)
+            Case "REG_DWORD"
+                key.SetValue(ValueName(name), CInt(value), RegistryValueKind.DWord)
+            Case Else
+                Throw New NotSupportedException(type)
+        End Select
+    End Sub
+
+    ' "HKEY_CURRENT_USER\Software\A\B" is key "Software\A" and value "B"; a trailing "\" names
+    ' the key's default value "".
+    Private Function KeyPath(ByVal name As String) As String
+        If Not name.StartsWith(HKCU, StringComparison.OrdinalIgnoreCase) Then Throw New NotSupportedException(name)
+        Return name.Substring(HKCU.Length, name.LastIndexOf("\") - HKCU.Length)
+    End Function
+
+    Private Function ValueName(ByVal name As String) As String
+        Return name.Substring(name.LastIndexOf("\") + 1)
+    End Function
+End Class
