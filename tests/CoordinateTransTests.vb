@@ -113,6 +113,7 @@ Public Class CoordinateTransTests
     <Fact>
     Public Sub WizardStepsThroughItsFrames()
         Assert.True(window.Frame1.Visible)
+        Assert.StartsWith("This wizard transforms coordinates", window.lb3.Text)
         Assert.False(window.CommandButton2.Enabled)
 
         window.CommandButton1.PerformClick()
