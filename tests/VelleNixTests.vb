@@ -21,9 +21,9 @@ Public Class VelleNixTests
     End Sub
 
     ''' <summary>
-    ''' First-run settings as writeFirstRunRegSettings leaves them, then the test's own changes.
+    ''' Leaves the settings as a first start does.
     ''' </summary>
-    Private Sub Settle()
+    Private Sub AfterFirstRun()
         MyRegistry.writeFirstRunRegSettings()
         MyRegistry.FirstRun = False
     End Sub
@@ -60,7 +60,7 @@ Public Class VelleNixTests
 
     <Fact>
     Public Sub StartShowsTheUpdateAndTrustsTheStartupFolder()
-        Settle()
+        AfterFirstRun()
         MyRegistry.NewVersion = "3"
         Registry.CurrentUser.CreateSubKey("Software\Microsoft\Office\16.0").SetValue("", "True")
         Registry.CurrentUser.DeleteSubKeyTree("Software\Microsoft\Office\15.0", False)
@@ -148,7 +148,7 @@ Public Class VelleNixTests
 
     <Fact>
     Public Sub MorePendingBackUpsThanTokensBringUpTokenFormFirst()
-        Settle()
+        AfterFirstRun()
         AddBackUps(21)
         Dim started As Boolean
         Dim skips As String = Nothing
@@ -171,7 +171,7 @@ Public Class VelleNixTests
 
     <Fact>
     Public Sub OutOfTokensLocksLater()
-        Settle()
+        AfterFirstRun()
         AddBackUps(30)
         VelleNix.My.MyProject.Forms.Form1.unBackedFiles = FileHandler.readUnBackedFiles
 
