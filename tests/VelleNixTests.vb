@@ -109,6 +109,9 @@ Public Class VelleNixTests
         Assert.Empty(visible())
         form.TxtBoxSearch.Text = ""
         Assert.Equal(2, visible().Count)
+        Raise(form.TxtBoxSearch, "OnLostFocus", EventArgs.Empty)
+        Assert.Equal("Looking for something?", form.TxtBoxSearch.Text)
+        Assert.Equal(2, visible().Count)
     End Sub
 
     <Fact>

@@ -333,7 +333,7 @@ Partial Class Form1
         '
         'FileBrowser
         '
-        Me.FileBrowser.Filter = "JRJ Files (*.jrj)| * .jrj"
+        Me.FileBrowser.Filter = "JRJ Files (*.jrj)|*.jrj"
         '
         'SaveFileDialog1
         '

@@ -167,7 +167,7 @@ Public Class Form1
         Dim btnX As btnRecentFiles
         Dim term As String = TxtBoxSearch.Text
 
-        If TxtBoxSearch.Text = "" Then
+        If TxtBoxSearch.Text = "" OrElse term = searchTextBoxInit Then
             ' Every control in FlowLayoutPanel1 must be a btnRecentFiles, or the cast in these
             ' loops fails.
             For Each btnX In FlowLayoutPanel1.Controls

@@ -354,7 +354,7 @@ Partial Class MainWindow
         '
         'FileBrowser
         '
-        Me.FileBrowser.Filter = "CSV files (*.csv)| * .csv"
+        Me.FileBrowser.Filter = "CSV files (*.csv)|*.csv"
         Me.FileBrowser.Title = "Open File"
         '
         'Frame2
