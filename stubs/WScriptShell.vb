@@ -1,24 +1,11 @@
 ' Stand-in for the Windows Script Host shell (COM ProgId "WScript.Shell"), which Mono cannot
-' create. CreateObject("WScript.Shell") finds this class by its ProgId. It holds only the two
-' members MyRegistry.RegisterTrust calls, both working on the real registry, for
-' HKEY_CURRENT_USER names only.
+' create. CreateObject("WScript.Shell") finds this class by its ProgId. It holds only the member
+' MyRegistry.RegisterTrust calls, working on the real registry, for HKEY_CURRENT_USER names only.
 Imports Microsoft.Win32
 
 <System.Runtime.InteropServices.ProgId("WScript.Shell")>
 Public Class WScriptShell
     Private Const HKCU As String = "HKEY_CURRENT_USER\"
-
-    ''' <summary>
-    ''' A name ending in "\" reads that key's default value, any other the named value. A missing
-    ''' key or value throws.
-    ''' </summary>
-    Public Function RegRead(ByVal name As String) As Object
-        Dim value As Object = Nothing
-        Dim key As RegistryKey = Registry.CurrentUser.OpenSubKey(KeyPath(name))
-        If key IsNot Nothing Then value = key.GetValue(ValueName(name))
-        If value Is Nothing Then Throw New ArgumentException("Unable to open registry key """ & name & """ for reading.")
-        Return value
-    End Function
 
     ''' <summary>
     ''' Writes the named value, creating its key. type is "REG_SZ" or "REG_DWORD".
@@ -35,8 +22,7 @@ Public Class WScriptShell
         End Select
     End Sub
 
-    ' "HKEY_CURRENT_USER\Software\A\B" is key "Software\A" and value "B"; a trailing "\" names
-    ' the key's default value "".
+    ' "HKEY_CURRENT_USER\Software\A\B" is key "Software\A" and value "B".
     Private Function KeyPath(ByVal name As String) As String
         If Not name.StartsWith(HKCU, StringComparison.OrdinalIgnoreCase) Then Throw New NotSupportedException(name)
         Return name.Substring(HKCU.Length, name.LastIndexOf("\") - HKCU.Length)

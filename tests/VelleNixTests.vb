@@ -62,7 +62,7 @@ Public Class VelleNixTests
     Public Sub StartShowsTheUpdateAndTrustsTheStartupFolder()
         AfterFirstRun()
         MyRegistry.NewVersion = "3"
-        Registry.CurrentUser.CreateSubKey("Software\Microsoft\Office\16.0").SetValue("", "True")
+        Registry.CurrentUser.CreateSubKey("Software\Microsoft\Office\16.0")
         Registry.CurrentUser.DeleteSubKeyTree("Software\Microsoft\Office\15.0", False)
 
         Dim form = StartVelleNix()

@@ -5,6 +5,7 @@ Imports System.IO
 Public Class Form1
     Private Const CONTROL_LINK As String = "https://goo.gl/maps/mjU24rfdEBrRmjR87?g_st=aw"
     Dim isSearchSelected As Boolean
+    Dim isBackingUp As Boolean
     Dim searchTextBoxInit As String = "Looking for something?"
     Private btnNewJRJ As New btnClickLogic
     Private btnOpenJRJ As New btnClickLogic
@@ -70,7 +71,7 @@ Public Class Form1
         ResizeWindow()
 
         'Populate Recent Files List
-        Dim i As Integer
+        Dim i As Integer = 1
         Dim recentFileSource As New RecentFiles
         Dim recentFiles As New List(Of RecentFiles)
         recentFiles = recentFileSource.getRecentFiles
@@ -85,7 +86,6 @@ Public Class Form1
             Dim recentFile As New RecentFiles
             recentFile = item
 
-            i = 1
             With btnRecentFiles
                 .lbProjName.Text = recentFile.ProjectName
                 ' Missing files stay in the list, with their path shown in red.
@@ -209,7 +209,8 @@ Public Class Form1
 
     Private Sub BackgroundFileBackUp()
         ' The form is hidden and the tray icon gets an Exit item so the user can still quit during
-        ' uploads.
+        ' uploads. isBackingUp lets the closes made from here on go through.
+        isBackingUp = True
         Me.Hide()
 
         ' Create the ToolStripMenuItem.
@@ -240,7 +241,7 @@ Public Class Form1
 
         Next
 
-        ' Reloaded so the count checked on the next close reflects only what is still pending.
+        ' Reloaded so that unBackedFiles holds only what is still pending.
         unBackedFiles = FileHandler.readUnBackedFiles
         ExitApplication()
     End Sub
@@ -253,8 +254,8 @@ Public Class Form1
     Private Sub Form1_Closing(sender As Object, e As System.ComponentModel.CancelEventArgs) Handles Me.Closing
 
         ' Closing is cancelled while backups run; more than five pending files and a network are
-        ' both needed to start them.
-        If HasInternet() And unBackedFiles.Count > 5 Then
+        ' both needed to start them, once.
+        If HasInternet() And unBackedFiles.Count > 5 And Not isBackingUp Then
             BackgroundFileBackUp()
             e.Cancel = True
         End If

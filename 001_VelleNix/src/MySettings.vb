@@ -77,7 +77,6 @@ Public Class RecentFiles
             For i = MAXRECENTS To arrMyModified.Count - 1
                 Dim strFilePath As String
                 strFilePath = Replace(arrFiles(i), "\", "%")
-                MsgBox(strFilePath)
                 tmpRegistry.DeleteValue(strFilePath)
             Next
         End If
@@ -94,6 +93,7 @@ Public Class RecentFiles
         arrFiles = Nothing
         arrMyModified = Nothing
         arrProjects = Nothing
+        tmpRegistry.Close()
         Return RecentFilesList
         On Error GoTo 0
     End Function
@@ -112,9 +112,8 @@ Module MyRegistry
     Dim objShell As Object = CreateObject("WScript.Shell", "")
 
     ''' <summary>
-    ''' For each listed Office version whose key can be read, adds the startup folder as an Excel
-    ''' trusted location with subfolders allowed. A version that isn't present makes RegRead throw,
-    ''' and the empty Catch skips it.
+    ''' For each listed Office version whose key exists, adds the startup folder as an Excel
+    ''' trusted location with subfolders allowed. A version that isn't present is skipped.
     ''' </summary>
     Public Sub RegisterTrust()
         Dim hkcu As RegistryKey
@@ -132,7 +131,7 @@ Module MyRegistry
 
         For i = 0 To 6
             Try
-                If objShell.RegRead(arrCurOfficeTrustVersions(i)) Then
+                If hkcu.OpenSubKey(Replace(arrCurOfficeTrustVersions(i), "HKEY_CURRENT_USER\", "")) IsNot Nothing Then
                     arrCurOfficeTrustVersions(i) = arrCurOfficeTrustVersions(i) & "Excel\Security\Trusted Locations\VelleNix\"
                     objShell.RegWrite(arrCurOfficeTrustVersions(i) & "path", Application.StartupPath & "\", "REG_SZ")
                     objShell.RegWrite(arrCurOfficeTrustVersions(i) & "Description", "2", "REG_SZ")
@@ -152,6 +151,7 @@ Module MyRegistry
             ' value comes back as Nothing.
             Dim tmpRegistry As RegistryKey = Registry.CurrentUser.CreateSubKey("Software\VelleNix\")
             Dim tmpRegValue As String = tmpRegistry.GetValue("CurrentVersion")
+            tmpRegistry.Close()
             Return tmpRegValue
         End Get
         Set(ByVal Value As String)
@@ -165,6 +165,7 @@ Module MyRegistry
         Get
             Dim tmpRegistry As RegistryKey = Registry.CurrentUser.CreateSubKey("Software\VelleNix\")
             Dim tmpRegValue As String = tmpRegistry.GetValue("NewVersion")
+            tmpRegistry.Close()
             Return tmpRegValue
         End Get
         Set(ByVal Value As String)
