@@ -26,6 +26,8 @@ Public Class CoordinateTransTests
         Assert.Equal(point.WGSNorthing, point.ITRFNorthing)
         Assert.InRange(point.latitude, 0.3476 - 0.000001, 0.3476 + 0.000001)
         Assert.InRange(point.longitude, 32.5825 - 0.000001, 32.5825 + 0.000001)
+        point.geographic(0.5, 36.8)
+        Assert.InRange(point.longitude, 36.8 - 0.000001, 36.8 + 0.000001)
 
         point.transform(100000, 500000, "NORTH", "ARC 1960")
         Assert.Equal(99698.55, point.WGSNorthing, 2)

@@ -53,13 +53,14 @@ Public Class MainWindow
                 Errors.OpenFIleError()
             Else
                 ' Previews at most seven rows and stops early at end of file.
+                colmCounter = 0
                 For i = 0 To 6
                     If mySReader.Peek() = -1 Then Exit For
                     line = mySReader.ReadLine
                     lineArray = Split(line, ",")
                     colms = UBound(lineArray) + 1
                     ' colmCounter keeps the widest row seen, and colms follows it. writeTransFile
-                    ' uses colms to size the header line.
+                    ' uses colmCounter to size the header line.
                     If colms > colmCounter Then
                         colmCounter = colms
                     Else
@@ -111,6 +112,7 @@ Public Class MainWindow
                 End If
             Case 4
                 writeTransFile()
+                If gotError Then Exit Sub
                 activeframe = 5
                 CommandButton1.Text = "Close"
                 ' MsgBoxStyle.OkOnly is 0, so only the Yes/No buttons are shown.
@@ -246,6 +248,7 @@ Public Class MainWindow
         On Error Resume Next
         Dim myReader As New StreamReader(transFile)
         Dim myWriter As New StreamWriter(outPutFile)
+        gotError = Err.Number <> 0
         If Err.Number = 75 Then
             Errors.fileAccessError()
         ElseIf Err.Number = 55 Then
@@ -256,6 +259,8 @@ Public Class MainWindow
             Errors.OpenFIleError()
         ElseIf Err.Number = 57 Then
             Err.Clear()
+            Errors.OpenFIleError()
+        ElseIf Err.Number <> 0 Then
             Errors.OpenFIleError()
         Else
 
@@ -269,9 +274,9 @@ Public Class MainWindow
                 headers = "Northing,Easting"
             End If
             ' Writes one leading comma per input column so the new headers sit above the appended
-            ' values. For example, colms = 2 gives ",,Northing,Easting", which puts the headers in
-            ' columns 3 and 4.
-            For i = 1 To colms
+            ' values. For example, colmCounter = 2 gives ",,Northing,Easting", which puts the
+            ' headers in columns 3 and 4.
+            For i = 1 To colmCounter
                 headerLine = headerLine & ","
 
             Next
@@ -322,6 +327,7 @@ Public Class MainWindow
             transformer = Nothing
 
         End If
+        If gotError Then myReader.Close() : myWriter.Close()
     End Sub
 
     Private Sub isSouth(ByVal val)

@@ -166,8 +166,8 @@ Public Class Transformation
         tau = Math.Atan(Math.Cos(deltaLambda) * Math.Tan(eta))
         enRad = fi + (1 + E_SQUARED * Math.Pow(Math.Cos(fi), 2) - 0.01010924511341436 * Math.Sin(fi) * Math.Cos(fi) * (tau - fi)) * (tau - fi)
 
-        ' The zone is fixed at meridian 33 (CENTRAL_MERIDIAN), whatever zone the grid values came
-        ' from.
+        ' The zone is fixed at meridian 33 (CENTRAL_MERIDIAN); geographic moves the longitude to
+        ' the zone its grid values came from.
         longitude = (deltaLambda / PI * 180) + 33
         latitude = (enRad / PI * 180)
     End Sub
@@ -228,6 +228,8 @@ Public Class Transformation
             hemisphere = "NORTH"
         End If
         transform(geogNorthing(lat, lon), geogEasting(lat, lon), hemisphere, "WGS 1984")
+        ' calculateLatLong counts from meridian 33; the grid values came from lon's own zone.
+        longitude = longitude - CENTRAL_MERIDIAN + CentralMeridian
     End Function
 
     Private Function geogEasting(ByVal lat As Double, ByVal lon As Double) As Double
