@@ -20,7 +20,7 @@ Public Class CoordinateTransTests
 
         point.geographic(0.3476, 32.5825)
         Assert.Equal(38421.28, point.WGSNorthing, 2)
-        Assert.Equal(453543.14, point.WGSEasing, 2)
+        Assert.Equal(453543.14, point.WGSEasting, 2)
         Assert.Equal(38723.0115, point.ARCNorthing, 4)
         Assert.Equal(453461.2587, point.ARCEasting, 4)
         Assert.Equal(point.WGSNorthing, point.ITRFNorthing)
@@ -35,7 +35,7 @@ Public Class CoordinateTransTests
 
         point.geographic(-0.3476, 32.5825)
         Assert.Equal(10000000 - 38421.28, point.WGSNorthing, 2)
-        point.transform(point.WGSNorthing, point.WGSEasing, "SOUTH", "WGS 1984")
+        point.transform(point.WGSNorthing, point.WGSEasting, "SOUTH", "WGS 1984")
         Assert.InRange(point.latitude, -0.3476 - 0.000001, -0.3476 + 0.000001)
 
         point.transform(1, 2, "NORTH", "UTM")

@@ -11,7 +11,7 @@ Module Errors
         MsgBox("No internet connection. Connect to the internet and try again.", MsgBoxStyle.Critical, "VelleNix")
     End Sub
 
-    Public Sub OpenFIleError()
+    Public Sub OpenFileError()
         MsgBox("The file could not be opened. Check that it exists and is not in use.", MsgBoxStyle.Critical, "VelleNix")
     End Sub
 

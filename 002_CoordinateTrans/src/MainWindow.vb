@@ -2,10 +2,10 @@ Imports System.IO
 Public Class MainWindow
 
 
-    Dim transfomration As New Transformation
+    Dim transformation As New Transformation
     Dim transFile As String
     Dim activeframe As Integer
-    Dim hemespere As String
+    Dim hemisphere As String
     Dim outPutFile As String
     Dim colms As Integer
     Dim colmCounter As Integer
@@ -50,7 +50,7 @@ Public Class MainWindow
             Dim mySReader As New StreamReader(transFile)
             If Err.Number = 57 Then
                 Err.Clear()
-                Errors.OpenFIleError()
+                Errors.OpenFileError()
             Else
                 ' Previews at most seven rows and stops early at end of file.
                 colmCounter = 0
@@ -253,15 +253,15 @@ Public Class MainWindow
             Errors.fileAccessError()
         ElseIf Err.Number = 55 Then
             Err.Clear()
-            Errors.OpenFIleError()
+            Errors.OpenFileError()
         ElseIf Err.Number = 56 Then
             Err.Clear()
-            Errors.OpenFIleError()
+            Errors.OpenFileError()
         ElseIf Err.Number = 57 Then
             Err.Clear()
-            Errors.OpenFIleError()
+            Errors.OpenFileError()
         ElseIf Err.Number <> 0 Then
-            Errors.OpenFIleError()
+            Errors.OpenFileError()
         Else
 
             ' Uses ComboBox1.Text, so a LAT-LONG source is labelled as LAT-LONG here.
@@ -308,11 +308,11 @@ Public Class MainWindow
                         Case "WGS 1984"
                             ' Output values are appended to the untouched input line without
                             ' rounding, unlike the single-point results.
-                            myWriter.WriteLine(line & "," & transformer.WGSNorthing & "," & transformer.WGSEasing)
+                            myWriter.WriteLine(line & "," & transformer.WGSNorthing & "," & transformer.WGSEasting)
                         Case "ARC 1960"
                             myWriter.WriteLine(line & "," & transformer.ARCNorthing & "," & transformer.ARCEasting)
                         Case "ITRF 2005"
-                            myWriter.WriteLine(line & "," & transformer.ITRFNorthing & "," & transformer.ITFREasting)
+                            myWriter.WriteLine(line & "," & transformer.ITRFNorthing & "," & transformer.ITRFEasting)
                         Case "LAT-LONG"
                             myWriter.WriteLine(line & "," & transformer.latitude & "," & transformer.longitude)
                     End Select
@@ -360,9 +360,9 @@ L0:
         End If
 
         If ComboBox4.Text = "LAT-LONG" Then
-            transfomration.geographic(TextBox1.Text, TextBox2.Text)
+            transformation.geographic(TextBox1.Text, TextBox2.Text)
         Else
-            transfomration.transform(TextBox1.Text, TextBox2.Text, ComboBox5.Text, ComboBox4.Text)
+            transformation.transform(TextBox1.Text, TextBox2.Text, ComboBox5.Text, ComboBox4.Text)
         End If
 
 
@@ -370,20 +370,20 @@ L0:
             Case "WGS 1984"
                 ' Grid values are rounded to three decimals. Latitude and longitude are shown
                 ' unrounded.
-                TextBox3.Text = Math.Round(transfomration.WGSNorthing, 3)
-                TextBox4.Text = Math.Round(transfomration.WGSEasing, 3)
+                TextBox3.Text = Math.Round(transformation.WGSNorthing, 3)
+                TextBox4.Text = Math.Round(transformation.WGSEasting, 3)
 
             Case "ARC 1960"
-                TextBox3.Text = Math.Round(transfomration.ARCNorthing, 3)
-                TextBox4.Text = Math.Round(transfomration.ARCEasting, 3)
+                TextBox3.Text = Math.Round(transformation.ARCNorthing, 3)
+                TextBox4.Text = Math.Round(transformation.ARCEasting, 3)
 
             Case "ITRF 2005"
-                TextBox3.Text = Math.Round(transfomration.ITRFNorthing, 3)
-                TextBox4.Text = Math.Round(transfomration.ITFREasting, 3)
+                TextBox3.Text = Math.Round(transformation.ITRFNorthing, 3)
+                TextBox4.Text = Math.Round(transformation.ITRFEasting, 3)
 
             Case "LAT-LONG"
-                TextBox3.Text = transfomration.latitude
-                TextBox4.Text = transfomration.longitude
+                TextBox3.Text = transformation.latitude
+                TextBox4.Text = transformation.longitude
 
             Case Else
                 TextBox3.Text = "ERROR"
@@ -427,6 +427,6 @@ L0:
     End Sub
 
     Private Sub MainWindow_Closing(sender As Object, e As System.ComponentModel.CancelEventArgs) Handles MyBase.Closing
-        transfomration = Nothing
+        transformation = Nothing
     End Sub
 End Class

@@ -8,8 +8,8 @@ Public Class Transformation
 
     Private Const A = 6378137                    'semi_major axis
     Private Const B = 6356752.31424518           'semi_minor_axis
-    Private Const ECENTRICITY = 0.0818191908426203
-    Private Const SECONDND_ECENTRICITY = 0.0820944379496945
+    Private Const ECCENTRICITY = 0.0818191908426203
+    Private Const SECOND_ECCENTRICITY = 0.0820944379496945
     Private Const E_SQUARED = 0.00673949674227624
     Private Const POLAR_RADIUS = 6399593.62576
     Private Const C = 6366197.724
@@ -21,11 +21,11 @@ Public Class Transformation
     'UTM factor
     Private Const UTM_FACTOR = 0.999996063120575
     Private Const FALSE_EASTING = 500000
-    Private Const SOUTH_HEMESPHERE = 10000000
-    Private Const NORTH_HEMESPHERE = 0
+    Private Const SOUTH_HEMISPHERE = 10000000
+    Private Const NORTH_HEMISPHERE = 0
 
     'ARC 1960 Modified to ITRF Constants
-    Private Const NORT_BASE_POINT = 5000
+    Private Const NORTH_BASE_POINT = 5000
     Private Const DELTA_N = 301.88
     Private Const DELTA_E = 80.11
 
@@ -76,14 +76,14 @@ Public Class Transformation
 
     'Q2 Constants
     Private Const ALPHA = 0.00505462255670718
-    Private Const BETTA = 0.0000425820153179551
+    Private Const BETA = 0.0000425820153179551
     Private Const GAMMA = 0.000000167405789550367
 
 
     Public ITRFNorthing As Double
-    Public ITFREasting As Double
+    Public ITRFEasting As Double
     Public WGSNorthing As Double
-    Public WGSEasing As Double
+    Public WGSEasting As Double
     Public latitude As Double
     Public longitude As Double
     Private Const FALSE_EAST = 500000
@@ -96,7 +96,7 @@ Public Class Transformation
     ''' fromCRS must match "WGS 1984", "ITRF 2005" or "ARC 1960" exactly. Any other value leaves
     ''' every output field as it was.
     ''' </summary>
-    Public Sub transform(ByVal inputNorthing As Double, ByVal inputEasting As Double, ByVal inputHemesphere As String, ByVal fromCRS As String)
+    Public Sub transform(ByVal inputNorthing As Double, ByVal inputEasting As Double, ByVal inputHemisphere As String, ByVal fromCRS As String)
 
         'Define Northing
         On Error Resume Next
@@ -113,10 +113,10 @@ Public Class Transformation
         falseNorth = 0
         ' Only the exact upper-case "NORTH" gives a false northing of 0. Any other text, including
         ' "north", gives 10,000,000.
-        If inputHemesphere = "NORTH" Then
-            falseNorth = NORTH_HEMESPHERE
+        If inputHemisphere = "NORTH" Then
+            falseNorth = NORTH_HEMISPHERE
         Else
-            falseNorth = SOUTH_HEMESPHERE
+            falseNorth = SOUTH_HEMISPHERE
         End If
 
 
@@ -131,7 +131,7 @@ Public Class Transformation
                 transformFromWGS()
                 calculateLatLong()
                 Exit Sub
-            ' ARC must run first because calculateLatLong reads WGSNorthing and WGSEasing.
+            ' ARC must run first because calculateLatLong reads WGSNorthing and WGSEasting.
             Case "ARC 1960"
                 transformFromARC()
                 calculateLatLong()
@@ -150,7 +150,7 @@ Public Class Transformation
         ' distances can be divided by ni directly.
         ni = POLAR_RADIUS / Math.Pow(1 + E_SQUARED * Math.Pow(Math.Cos(fi), 2), 0.5) * SCALE_FACTOR
         ' 500000 is the false easting, the same value as FALSE_EASTING.
-        a0 = (WGSEasing - 500000) / ni
+        a0 = (WGSEasting - 500000) / ni
         zeta = E_SQUARED * Math.Pow(a0, 2) / 2 * Math.Pow(Math.Cos(fi), 2)
         xi = a0 * (1 - zeta / 3)
         senH = (Math.Exp(xi) - Math.Exp(-xi)) / 2
@@ -159,7 +159,7 @@ Public Class Transformation
         j2 = fi + (a1 / 2)
         j4 = (3 * j2 + a2) / 4
         j6 = (5 * j4 + a2 * Math.Pow(Math.Cos(fi), 2)) / 3
-        bfi = 6397033.788309696 * (fi - ALPHA * j2 + BETTA * j4 - GAMMA * j6)
+        bfi = 6397033.788309696 * (fi - ALPHA * j2 + BETA * j4 - GAMMA * j6)
         b0 = (WGSNorthing - falseNorth - bfi) / ni
         eta = b0 * (1 - zeta) + fi
         deltaLambda = Math.Atan(senH / Math.Cos(eta))
@@ -183,14 +183,14 @@ Public Class Transformation
         WGSNorthing = falseNorth + ((northing - falseNorth) / UTM_FACTOR) - DELTA_N - ((Math.Pow((easting - 500000), 2) - Math.Pow((northing - falseNorth), 2)) / 250000000000)
 
         'Q2 Calculate ITRF coordinates
-        WGSEasing = easting / UTM_FACTOR + DELTA_E + ((northing - falseNorth) * (easting - 500000)) / 125000000000
+        WGSEasting = easting / UTM_FACTOR + DELTA_E + ((northing - falseNorth) * (easting - 500000)) / 125000000000
 
         ' ARC input is passed through unchanged as the ARC output.
         ARCNorthing = northing
         ARCEasting = easting
 
         ITRFNorthing = WGSNorthing
-        ITFREasting = WGSEasing
+        ITRFEasting = WGSEasting
     End Sub
     Private Sub transformFromWGS()
         'Q2 Start
@@ -198,10 +198,10 @@ Public Class Transformation
         On Error Resume Next
 
         ITRFNorthing = northing
-        ITFREasting = easting
+        ITRFEasting = easting
 
         WGSNorthing = northing
-        WGSEasing = easting
+        WGSEasting = easting
 
         ' The quadratic terms are measured from easting 500000 and the false northing, so they
         ' vanish at the zone origin.
@@ -245,8 +245,8 @@ Public Class Transformation
         ' 180 + 3 = 39.
         CentralMeridian = (utmZone - 1) * 6 - 180 + 3
 
-        ' 0.00669438 is ECENTRICITY squared, the first eccentricity. E_SQUARED, used in the
-        ' inverse, is SECONDND_ECENTRICITY squared.
+        ' 0.00669438 is ECCENTRICITY squared, the first eccentricity. E_SQUARED, used in the
+        ' inverse, is SECOND_ECCENTRICITY squared.
         N = A / Math.Sqrt(1 - eccentricitySquared * Math.Pow(Math.Sin(lat * PI / 180), 2))
         T = Math.Pow(Math.Tan(lat * PI / 180), 2)
 
@@ -301,9 +301,9 @@ Public Class Transformation
         'Arbitrarily offset the calculated northing in the southern hemisphere
         If hemisphere = 1 Then
             ' In the south, 10,000,000 is added so that northings stay positive.
-            UTMFalseNorthing = NORTH_HEMESPHERE
+            UTMFalseNorthing = NORTH_HEMISPHERE
         Else
-            UTMFalseNorthing = SOUTH_HEMESPHERE
+            UTMFalseNorthing = SOUTH_HEMISPHERE
         End If
 
         'Calculate the UTM values...
