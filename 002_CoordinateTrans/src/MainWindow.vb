@@ -74,8 +74,7 @@ Public Class MainWindow
 
                 lbl3tooltip.SetToolTip(label3, transFile)
                 label3.Text = transFile
-                PathArray = (Split(transFile, "\"))
-                Dim ubounds As Integer = UBound(PathArray)
+                PathArray = Split(transFile, "\")
                 ' Drops the last four characters, assumed to be ".csv", and appends a suffix, so
                 ' "C:\data\pts.csv" becomes "C:\data\pts_transformed.csv". A different extension
                 ' length would cut the name wrongly.

@@ -52,7 +52,6 @@ Public Class Transformation
     Dim falseNorth As Double
 
 
-    'Set-Q1
     Public ARCNorthing As Double
     Public ARCEasting As Double
     Dim fi As Double
@@ -74,7 +73,6 @@ Public Class Transformation
     Dim enRad As Double
 
 
-    'Q2 Constants
     Private Const ALPHA = 0.00505462255670718
     Private Const BETA = 0.0000425820153179551
     Private Const GAMMA = 0.000000167405789550367
@@ -149,8 +147,7 @@ Public Class Transformation
         ' Multiplying by SCALE_FACTOR folds the 0.9996 grid scale into the radius, so grid
         ' distances can be divided by ni directly.
         ni = POLAR_RADIUS / Math.Pow(1 + E_SQUARED * Math.Pow(Math.Cos(fi), 2), 0.5) * SCALE_FACTOR
-        ' 500000 is the false easting, the same value as FALSE_EASTING.
-        a0 = (WGSEasting - 500000) / ni
+        a0 = (WGSEasting - FALSE_EASTING) / ni
         zeta = E_SQUARED * Math.Pow(a0, 2) / 2 * Math.Pow(Math.Cos(fi), 2)
         xi = a0 * (1 - zeta / 3)
         senH = (Math.Exp(xi) - Math.Exp(-xi)) / 2
@@ -168,22 +165,21 @@ Public Class Transformation
 
         ' The zone is fixed at meridian 33 (CENTRAL_MERIDIAN); geographic moves the longitude to
         ' the zone its grid values came from.
-        longitude = (deltaLambda / PI * 180) + 33
+        longitude = (deltaLambda / PI * 180) + CENTRAL_MERIDIAN
         latitude = (enRad / PI * 180)
     End Sub
 
     Private Sub transformFromARC()
-        'Q2 Start
-        'Q2 Calculate ITRF coordinates
+        'Calculate ITRF coordinates
         On Error Resume Next
 
         ' This is the inverse of the shift in transformFromWGS: it divides by UTM_FACTOR and
         ' subtracts the deltas. Northing 100000 and easting 500000 in the north give 100000.39 -
         ' 301.88 + 0.04 = 99698.55.
-        WGSNorthing = falseNorth + ((northing - falseNorth) / UTM_FACTOR) - DELTA_N - ((Math.Pow((easting - 500000), 2) - Math.Pow((northing - falseNorth), 2)) / 250000000000)
+        WGSNorthing = falseNorth + ((northing - falseNorth) / UTM_FACTOR) - DELTA_N - ((Math.Pow((easting - FALSE_EASTING), 2) - Math.Pow((northing - falseNorth), 2)) / 250000000000)
 
-        'Q2 Calculate ITRF coordinates
-        WGSEasting = easting / UTM_FACTOR + DELTA_E + ((northing - falseNorth) * (easting - 500000)) / 125000000000
+        'Calculate ITRF coordinates
+        WGSEasting = easting / UTM_FACTOR + DELTA_E + ((northing - falseNorth) * (easting - FALSE_EASTING)) / 125000000000
 
         ' ARC input is passed through unchanged as the ARC output.
         ARCNorthing = northing
@@ -193,8 +189,7 @@ Public Class Transformation
         ITRFEasting = WGSEasting
     End Sub
     Private Sub transformFromWGS()
-        'Q2 Start
-        'Q2 Calculate ITRF coordinates
+        'Calculate ITRF coordinates
         On Error Resume Next
 
         ITRFNorthing = northing
@@ -205,10 +200,9 @@ Public Class Transformation
 
         ' The quadratic terms are measured from easting 500000 and the false northing, so they
         ' vanish at the zone origin.
-        ARCNorthing = falseNorth + ((northing - falseNorth) * UTM_FACTOR) + DELTA_N + ((Math.Pow((easting - 500000), 2) - Math.Pow((northing - falseNorth), 2)) / 250000000000)
+        ARCNorthing = falseNorth + ((northing - falseNorth) * UTM_FACTOR) + DELTA_N + ((Math.Pow((easting - FALSE_EASTING), 2) - Math.Pow((northing - falseNorth), 2)) / 250000000000)
 
-        'Q2 Calculate ITRF coordinates
-        ARCEasting = easting * UTM_FACTOR - DELTA_E - ((northing - falseNorth) * (easting - 500000)) / 125000000000
+        ARCEasting = easting * UTM_FACTOR - DELTA_E - ((northing - falseNorth) * (easting - FALSE_EASTING)) / 125000000000
     End Sub
 
     ''' <summary>
@@ -264,8 +258,7 @@ Public Class Transformation
 
         ' Rounds to two decimals, i.e. centimetres. The value passes through a string and back to
         ' Double.
-        geogEasting = Format(UTMEasting, "0.00")
-        Return geogEasting
+        Return Format(UTMEasting, "0.00")
     End Function
 
     Private Function geogNorthing(ByVal lat As Double, ByVal lon As Double) As Double
@@ -311,7 +304,6 @@ Public Class Transformation
                                       (Math.Pow(AA, 2) / 2 + (5 - T + 9 * CC + 4 * Math.Pow(CC, 2)) * Math.Pow(AA, 4) / 24 +
                                        (61 - 58 * T + Math.Pow(T, 2) + 600 * CC - 330 * eccentricitySquared) * (Math.Pow(AA, 6)) / 720)) + UTMFalseNorthing
 
-        geogNorthing = Format(UTMNorthing, "0.00")
-        Return geogNorthing
+        Return Format(UTMNorthing, "0.00")
     End Function
 End Class
