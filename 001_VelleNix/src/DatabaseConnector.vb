@@ -18,7 +18,7 @@ Module DatabaseConnector
     Private query As String
 
     'Method to Delete Recent File from database
-    Sub DeleteRecentFile(ByVal deletaFilePath As String)
+    Sub DeleteRecentFile(ByVal deleteFilePath As String)
 
         Try
 
@@ -33,7 +33,7 @@ Module DatabaseConnector
             command = New OleDbCommand(query, connection)
             ' OLE DB binds parameters by position, so the name is ignored; Nothing is sent as an
             ' empty string.
-            command.Parameters.AddWithValue("@FilePath", If(deletaFilePath, ""))
+            command.Parameters.AddWithValue("@FilePath", If(deleteFilePath, ""))
 
             reader = command.ExecuteReader()
 

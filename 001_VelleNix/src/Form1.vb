@@ -51,8 +51,7 @@ Public Class Form1
         End If
 
         If (My.Application.CommandLineArgs.Count > 0) Then
-            Dim commandstr As String = My.Application.CommandLineArgs(0)
-            FileHandler.runFileHandler("OPEN", commandstr)
+            FileHandler.runFileHandler("OPEN", My.Application.CommandLineArgs(0))
             ' Close does not leave this Sub, so the rest of Load still runs.
             Me.Close()
         End If
@@ -73,18 +72,14 @@ Public Class Form1
         'Populate Recent Files List
         Dim i As Integer = 1
         Dim recentFileSource As New RecentFiles
-        Dim recentFiles As New List(Of RecentFiles)
-        recentFiles = recentFileSource.getRecentFiles
+        Dim recentFiles As List(Of RecentFiles) = recentFileSource.getRecentFiles
 
-        For Each item As RecentFiles In recentFiles
+        For Each recentFile As RecentFiles In recentFiles
             Dim btnRecentFiles As New btnRecentFiles
             Dim btnOpenFile As New btnClickLogic
             Dim btnOpenProjName As New btnClickLogic
             Dim btnOpenPath As New btnClickLogic
-            Dim btnOpenDateModed As New btnClickLogic
-
-            Dim recentFile As New RecentFiles
-            recentFile = item
+            Dim btnOpenDateModified As New btnClickLogic
 
             With btnRecentFiles
                 .lbProjName.Text = recentFile.ProjectName
@@ -107,7 +102,7 @@ Public Class Form1
             btnOpenFile.MyButton2 = btnRecentFiles.PictureBox1
             btnOpenProjName.MyButton2 = btnRecentFiles.lbProjName
             btnOpenPath.MyButton2 = btnRecentFiles.lbPath
-            btnOpenDateModed.MyButton2 = btnRecentFiles.lbDate
+            btnOpenDateModified.MyButton2 = btnRecentFiles.lbDate
 
             FlowLayoutPanel1.Controls.Add(btnRecentFiles)
             i += 1
@@ -194,8 +189,7 @@ Public Class Form1
 
         ' This only reports that some network interface is up, not that the internet can be
         ' reached.
-        Dim isInternetConnected As Boolean = System.Net.NetworkInformation.NetworkInterface.GetIsNetworkAvailable()
-        Return isInternetConnected
+        Return System.Net.NetworkInformation.NetworkInterface.GetIsNetworkAvailable()
 
     End Function
 

@@ -21,7 +21,6 @@ Public Class RecentFiles
         On Error Resume Next
 
         Dim tmpRegistry As RegistryKey = Registry.CurrentUser.CreateSubKey("Software\VelleNix\RecentFiles\")
-        Dim timeStamp As String
         Dim entryDate As System.DateTime
         Dim strArr() As String
         Dim arrMyModified As New ArrayList
@@ -31,8 +30,7 @@ Public Class RecentFiles
         For i = 0 To valueNames.Length - 1
             ' Index 0 holds the timestamp and index 1 the project name.
             strArr = Split(tmpRegistry.GetValue(valueNames(i)), "<>")
-            timeStamp = CDate(strArr(0))
-            entryDate = CDate(timeStamp)
+            entryDate = CDate(strArr(0))
 
             ' Undo the "%" encoding, so "C:%Jobs%a.cdx" becomes "C:\Jobs\a.cdx".
             Dim entryPath As String = Replace(valueNames(i), "%", "\")
@@ -47,8 +45,6 @@ Public Class RecentFiles
             End If
         Next
 
-        Dim OrderBy As New List(Of VariantType)
-
         ' Bubble sort on date, descending. All three lists swap together so index i still refers
         ' to the same entry in each. For example, dates 1 Mar and 5 Mar end up as 5 Mar then 1
         ' Mar.
@@ -60,12 +56,12 @@ Public Class RecentFiles
                     arrMyModified(InnerLoopIndex + 1) = tmpDate
 
                     Dim tmpFile = arrFiles(InnerLoopIndex)
-                    arrFiles(InnerLoopIndex) = arrFiles((InnerLoopIndex) + 1)
-                    arrFiles((InnerLoopIndex) + 1) = tmpFile
+                    arrFiles(InnerLoopIndex) = arrFiles(InnerLoopIndex + 1)
+                    arrFiles(InnerLoopIndex + 1) = tmpFile
 
                     Dim tmpProject = arrProjects(InnerLoopIndex)
-                    arrProjects(InnerLoopIndex) = arrProjects((InnerLoopIndex) + 1)
-                    arrProjects((InnerLoopIndex) + 1) = tmpProject
+                    arrProjects(InnerLoopIndex) = arrProjects(InnerLoopIndex + 1)
+                    arrProjects(InnerLoopIndex + 1) = tmpProject
 
                 End If
             Next
@@ -75,9 +71,7 @@ Public Class RecentFiles
         ' by encoding "\" back to "%".
         If arrMyModified.Count > MAXRECENTS Then
             For i = MAXRECENTS To arrMyModified.Count - 1
-                Dim strFilePath As String
-                strFilePath = Replace(arrFiles(i), "\", "%")
-                tmpRegistry.DeleteValue(strFilePath)
+                tmpRegistry.DeleteValue(Replace(arrFiles(i), "\", "%"))
             Next
         End If
 
